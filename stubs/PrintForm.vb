@@ -21,9 +21,12 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks.Printing
 
         ''' <summary>
         ''' The client area is copied from the screen, since under Mono DrawToBitmap leaves out
-        ''' child controls; so the form must be shown and on top.
+        ''' child controls; so the form must be shown and on top. It is repainted first, so that
+        ''' nothing of a dialog just closed over it is left.
         ''' </summary>
         Public Sub Print(ByVal PrintForm As Form, ByVal PrintOption As PrintOption)
+            PrintForm.Refresh()
+            Application.DoEvents()
             Dim Area As Rectangle = PrintForm.RectangleToScreen(PrintForm.ClientRectangle)
             Using Image As New Bitmap(Area.Width, Area.Height), Document As New System.Drawing.Printing.PrintDocument
                 Using ImageGraphics As Graphics = Graphics.FromImage(Image)
