@@ -25,7 +25,6 @@ Friend Module Dialog
         modScoreboard.LoadOptions()
         Dim Options As New frmOptions
         Options.Show()
-        Application.DoEvents()
         Return Options
     End Function
 
