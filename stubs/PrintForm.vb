@@ -40,14 +40,7 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks.Printing
                     PrinterSettings.PrintFileName = PrintFileName
                 End If
                 AddHandler Document.PrintPage, Sub(sender, e) e.Graphics.DrawImage(Image, e.MarginBounds.Location)
-                If PrintAction = System.Drawing.Printing.PrintAction.PrintToPreview Then
-                    Using Preview As New PrintPreviewDialog
-                        Preview.Document = Document
-                        Preview.ShowDialog(PrintForm)
-                    End Using
-                Else
-                    Document.Print()
-                End If
+                Document.Print()
             End Using
         End Sub
     End Class
