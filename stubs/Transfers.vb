@@ -25,19 +25,20 @@ Namespace Global.MD.Options
         End Function
 
         Public Sub LoadFromStore(ByVal Prefix As String)
-            Me.Prefix = Prefix
-            For Each Control In Names.Keys
-                Show(Control, False)
-            Next
+            Load(Prefix, False)
         End Sub
 
         ''' <summary>
         ''' Each control shows its default, and reports it, so the store takes it too.
         ''' </summary>
         Public Sub LoadFromDefaults(ByVal Prefix As String)
+            Load(Prefix, True)
+        End Sub
+
+        Private Sub Load(ByVal Prefix As String, ByVal FromDefault As Boolean)
             Me.Prefix = Prefix
             For Each Control In Names.Keys
-                Show(Control, True)
+                Show(Control, FromDefault)
             Next
         End Sub
 
